@@ -1,0 +1,130 @@
+' Each test shows Form1 as the program does, so Form1_Load runs and the buttons can be clicked.
+' Run under Xvfb where there is no screen.
+Public Class Form1Tests
+    Implements IDisposable
+
+    Private ReadOnly form As New WindowsApplication1.Form1()
+
+    Public Sub New()
+        form.Show()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        form.Close()
+    End Sub
+
+    Private Function Box(ByVal name As String) As TextBoxBase
+        Return form.Controls(name)
+    End Function
+
+    Private Sub Click(ByVal name As String)
+        CType(form.Controls(name), Button).PerformClick()
+    End Sub
+
+    Private Function Output() As String
+        Return Box("RichTextBox2").Text
+    End Function
+
+    Private Sub Raise(ByVal box As Control, ByVal handler As String)
+        GetType(Control).GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {EventArgs.Empty})
+    End Sub
+
+    <Fact>
+    Public Sub StartPutsEnglishCaptions()
+        Assert.Equal("Col2Const", form.Text)
+        Assert.Equal("convert to large characters", form.Controls("Button1").Text)
+        Assert.Equal("text left side", form.Controls("Label3").Text)
+        Assert.Equal("add text left side", form.Controls("Button5").Text)
+        Assert.Equal("text right side", form.Controls("Label4").Text)
+        Assert.Equal("text right side", form.Controls("Button6").Text)
+        Assert.Equal("first index", form.Controls("Label2").Text)
+    End Sub
+
+    <Fact>
+    Public Sub ConvertGivesUpperCaseWithUnderscores()
+        Box("RichTextBox1").Text = "myValueName"
+        Click("Button1")
+        Assert.Equal("MY_VALUE_NAME", Output())
+    End Sub
+
+    <Fact>
+    Public Sub ConvertPlacesNoUnderscoreAtStartsOrInCapitalRuns()
+        Box("RichTextBox1").Text = "HTTPServer" & vbCrLf & "Ab cD" & vbTab & "Ef" & ChrW(&H3000) & "Gh"
+        Click("Button1")
+        Assert.Equal("HTTPSERVER" & vbCrLf & "AB C_D" & vbTab & "EF" & ChrW(&H3000) & "GH", Output())
+    End Sub
+
+    <Fact>
+    Public Sub EmptyInputOrOutputIsLeftAlone()
+        Box("RichTextBox2").Text = "kept"
+        Click("Button1")
+        Assert.Equal("kept", Output())
+        Box("RichTextBox2").Text = ""
+        For Each name In {"Button2", "Button5", "Button6", "Button7"}
+            Click(name)
+            Assert.Equal("", Output())
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub TabBecomesCrLf()
+        Box("RichTextBox2").Text = "a" & vbTab & "b"
+        Click("Button2")
+        Assert.Equal("a" & vbCrLf & "b", Output())
+    End Sub
+
+    <Fact>
+    Public Sub CrLfBecomesTab()
+        Box("RichTextBox2").Text = "a" & vbCrLf & "b"
+        Click("Button3")
+        Assert.Equal("a" & vbTab & "b", Output())
+    End Sub
+
+    <Fact>
+    Public Sub LfBecomesTab()
+        Box("RichTextBox2").Text = "a" & vbLf & "b"
+        Click("Button4")
+        Assert.Equal("a" & vbTab & "b", Output())
+    End Sub
+
+    <Fact>
+    Public Sub AddTextAtTheLeft()
+        Box("RichTextBox2").Text = "a" & vbCrLf & "b"
+        Box("TextBox1").Text = "x"
+        Click("Button5")
+        Assert.Equal("xa" & vbCrLf & "xb", Output())
+    End Sub
+
+    <Fact>
+    Public Sub AddTextAtTheRight()
+        Box("RichTextBox2").Text = "a" & vbCrLf & "b"
+        Box("TextBox2").Text = "y"
+        Click("Button6")
+        Assert.Equal("ay" & vbCrLf & "by", Output())
+    End Sub
+
+    <Fact>
+    Public Sub AddSerialNumbersAtTheRight()
+        Box("RichTextBox2").Text = "a" & vbCrLf & "b" & vbCrLf & "c"
+        Box("TextBox3").Text = "5"
+        Click("Button7")
+        Assert.Equal("a5" & vbCrLf & "b6" & vbCrLf & "c7", Output())
+    End Sub
+
+    <Fact>
+    Public Sub SerialStartMustBeNumeric()
+        Assert.Equal(-1D, form.isNum("5"))
+        Assert.Equal(0D, form.isNum("abc"))
+        Assert.Equal(0D, form.isNum(""))
+    End Sub
+
+    <Fact>
+    Public Sub HoverSelectsAllAndLeaveClears()
+        Dim input = Box("RichTextBox1")
+        input.Text = "abc"
+        Raise(input, "OnMouseHover")
+        Assert.Equal(3, input.SelectionLength)
+        Raise(input, "OnMouseLeave")
+        Assert.Equal(0, input.SelectionLength)
+    End Sub
+End Class
