@@ -274,10 +274,10 @@ Public Class Form1
             Dim index As Integer
             Dim cnt As Integer
             cnt = 0
-            ' This walks back from the last line to the last one that is not just a line break. If
-            ' every line is a break, cnt stays 0 and only the first line is kept.
+            ' This walks back from the last line to the last one that is not empty (just a line
+            ' break). If every line is empty, cnt stays 0 and only the first line is kept.
             For index = .Lines.Length - 1 To 0 Step -1
-                If (.Lines(index) <> vbCrLf) And (.Lines(index) <> vbLf) Then
+                If .Lines(index) <> "" Then
                     cnt = index
                     Exit For
                 End If

@@ -42,16 +42,16 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub ConvertGivesUpperCaseWithUnderscores()
-        Box("RichTextBox1").Text = "myValueName"
+        Box("RichTextBox1").Text = "myValueName" & vbCrLf & "HTTPServer" & vbCrLf & vbCrLf & vbCrLf
         Click("Button1")
-        Assert.Equal("MY_VALUE_NAME", Output())
+        Assert.Equal("MY_VALUE_NAME" & vbCrLf & "HTTPSERVER", Output())
     End Sub
 
     <Fact>
     Public Sub ConvertPlacesNoUnderscoreAtStartsOrInCapitalRuns()
-        Box("RichTextBox1").Text = "HTTPServer" & vbCrLf & "Ab cD" & vbTab & "Ef" & ChrW(&H3000) & "Gh"
+        Box("RichTextBox1").Text = "AbcDE" & vbCrLf & "Ab cD" & vbTab & "Ef" & ChrW(&H3000) & "Gh"
         Click("Button1")
-        Assert.Equal("HTTPSERVER" & vbCrLf & "AB C_D" & vbTab & "EF" & ChrW(&H3000) & "GH", Output())
+        Assert.Equal("ABC_DE" & vbCrLf & "AB C_D" & vbTab & "EF" & ChrW(&H3000) & "GH", Output())
     End Sub
 
     <Fact>
