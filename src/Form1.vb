@@ -208,7 +208,8 @@ Public Class Form1
         RichTextBox1.SelectAll()
     End Sub
     Private Sub RichTextBox2_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles RichTextBox2.MouseHover
-
+        RichTextBox2.Focus()
+        RichTextBox2.SelectAll()
     End Sub
 
     Private Sub RichTextBox1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles RichTextBox1.MouseLeave
@@ -217,7 +218,8 @@ Public Class Form1
     End Sub
 
     Private Sub RichTextBox2_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles RichTextBox2.MouseLeave
-
+        RichTextBox2.SelectionStart = 0
+        RichTextBox2.SelectionLength = 0
     End Sub
 
 

@@ -120,11 +120,13 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub HoverSelectsAllAndLeaveClears()
-        Dim input = Box("RichTextBox1")
-        input.Text = "abc"
-        Raise(input, "OnMouseHover")
-        Assert.Equal(3, input.SelectionLength)
-        Raise(input, "OnMouseLeave")
-        Assert.Equal(0, input.SelectionLength)
+        For Each name In {"RichTextBox1", "RichTextBox2"}
+            Dim box = Me.Box(name)
+            box.Text = "abc"
+            Raise(box, "OnMouseHover")
+            Assert.Equal(3, box.SelectionLength)
+            Raise(box, "OnMouseLeave")
+            Assert.Equal(0, box.SelectionLength)
+        Next
     End Sub
 End Class
