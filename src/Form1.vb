@@ -262,7 +262,7 @@ Public Class Form1
             Label4.Text = "text right side"
             Button6.Text = "text right side"
             Label2.Text = "first index"
-            Button7.Text = "add index left side"
+            Button7.Text = "add index right side"
             sMsg01 = "it's not numeric!"
         End If
     End Sub

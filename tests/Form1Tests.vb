@@ -38,6 +38,7 @@ Public Class Form1Tests
         Assert.Equal("text right side", form.Controls("Label4").Text)
         Assert.Equal("text right side", form.Controls("Button6").Text)
         Assert.Equal("first index", form.Controls("Label2").Text)
+        Assert.Equal("add index right side", form.Controls("Button7").Text)
     End Sub
 
     <Fact>
