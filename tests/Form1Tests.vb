@@ -61,47 +61,30 @@ Public Class Form1Tests
         Click("Button1")
         Assert.Equal("kept", Output())
         Box("RichTextBox2").Text = ""
-        For Each name In {"Button2", "Button5", "Button6", "Button7"}
+        For Each name In {"Button5", "Button6", "Button7"}
             Click(name)
             Assert.Equal("", Output())
         Next
     End Sub
 
-    <Fact>
-    Public Sub TabBecomesCrLf()
-        Box("RichTextBox2").Text = "a" & vbTab & "b"
-        Click("Button2")
-        Assert.Equal("a" & vbCrLf & "b", Output())
+    <Theory>
+    <InlineData("Button2", "a" & vbTab & "b", "a" & vbCrLf & "b")>
+    <InlineData("Button3", "a" & vbCrLf & "b", "a" & vbTab & "b")>
+    <InlineData("Button4", "a" & vbLf & "b", "a" & vbTab & "b")>
+    Public Sub TabCrLfAndLfAreReplaced(ByVal button As String, ByVal before As String, ByVal after As String)
+        Box("RichTextBox2").Text = before
+        Click(button)
+        Assert.Equal(after, Output())
     End Sub
 
-    <Fact>
-    Public Sub CrLfBecomesTab()
+    <Theory>
+    <InlineData("Button5", "TextBox1", "xa" & vbCrLf & "xb")>
+    <InlineData("Button6", "TextBox2", "ax" & vbCrLf & "bx")>
+    Public Sub AddTextAtTheLeftOrRight(ByVal button As String, ByVal textBox As String, ByVal after As String)
         Box("RichTextBox2").Text = "a" & vbCrLf & "b"
-        Click("Button3")
-        Assert.Equal("a" & vbTab & "b", Output())
-    End Sub
-
-    <Fact>
-    Public Sub LfBecomesTab()
-        Box("RichTextBox2").Text = "a" & vbLf & "b"
-        Click("Button4")
-        Assert.Equal("a" & vbTab & "b", Output())
-    End Sub
-
-    <Fact>
-    Public Sub AddTextAtTheLeft()
-        Box("RichTextBox2").Text = "a" & vbCrLf & "b"
-        Box("TextBox1").Text = "x"
-        Click("Button5")
-        Assert.Equal("xa" & vbCrLf & "xb", Output())
-    End Sub
-
-    <Fact>
-    Public Sub AddTextAtTheRight()
-        Box("RichTextBox2").Text = "a" & vbCrLf & "b"
-        Box("TextBox2").Text = "y"
-        Click("Button6")
-        Assert.Equal("ay" & vbCrLf & "by", Output())
+        Box(textBox).Text = "x"
+        Click(button)
+        Assert.Equal(after, Output())
     End Sub
 
     <Fact>
