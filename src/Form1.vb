@@ -98,11 +98,12 @@ Public Class Form1
     End Sub
 
     '------------------------------------------------------------------------------
-    'CrLf --> Tab
+    'CrLf --> Tab (a line typed or given back by the box ends with a single LF)
     '------------------------------------------------------------------------------
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         If RichTextBox2.Lines.Length <= 0 Then Exit Sub
         subConv(vbCrLf, vbTab)
+        subConv(vbLf, vbTab)
     End Sub
 
     '------------------------------------------------------------------------------
@@ -291,10 +292,10 @@ Public Class Form1
             .Text = ""
             For index = 0 To cnt
                 ' Lines are rejoined with CrLf, and the break after the last kept line is cut off
-                ' on the next step.
+                ' on the next step, whether the box gives it back as CrLf or as a single LF.
                 .Text = .Text & ALine(index) & vbCrLf
             Next index
-            .Text = Mid(.Text, 1, .Text.Length - 2)
+            .Text = .Text.TrimEnd(vbCrLf.ToCharArray())
         End With
     End Sub
 

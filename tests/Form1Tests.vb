@@ -70,6 +70,7 @@ Public Class Form1Tests
     <Theory>
     <InlineData("Button2", "a" & vbTab & "b", "a" & vbCrLf & "b")>
     <InlineData("Button3", "a" & vbCrLf & "b", "a" & vbTab & "b")>
+    <InlineData("Button3", "a" & vbLf & "b" & vbCrLf & "c", "a" & vbTab & "b" & vbTab & "c")>
     <InlineData("Button4", "a" & vbLf & "b", "a" & vbTab & "b")>
     Public Sub TabCrLfAndLfAreReplaced(ByVal button As String, ByVal before As String, ByVal after As String)
         Box("RichTextBox2").Text = before
