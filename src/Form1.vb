@@ -163,7 +163,7 @@ Public Class Form1
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
         ' The number is checked before the emptiness check, so a non-numeric start shows the
         ' message even when there is no output text.
-        If Not isNum((TextBox3.Text)) Then
+        If Not isNum(TextBox3.Text) Then
             MsgBox(sMsg01)
             TextBox3.Focus()
             Exit Sub
